@@ -1,5 +1,3 @@
-Imports WindowsApplication1
-
 Public Class Form1Tests
 
     ' A shown Form1, made as the program makes it, with the inputs chosen from its combo items.
@@ -28,7 +26,7 @@ Public Class Form1Tests
     End Function
 
     ' Runs act on the next form that opens, from a timer started before the click that shows it.
-    Friend Shared Sub OnNextForm(ByVal act As Action(Of Form))
+    Private Shared Sub OnNextForm(ByVal act As Action(Of Form))
         Dim before = Application.OpenForms.Count
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
