@@ -224,12 +224,20 @@ Public Class Form1
                 End Select
         End Select
 
-        ' Here CheckBox1 changes the period only for the 0.05 system.
+        ' As in BtnCalc_Click, CheckBox1 grows the period by 1.25 for every system.
         Select Case B
             Case 0.08
-                n = 0.08 * HighU ^ 0.75
+                If CheckBox1.Checked Then
+                    n = 0.08 * 1.25 * HighU ^ 0.75
+                Else
+                    n = 0.08 * HighU ^ 0.75
+                End If
             Case 0.07
-                n = 0.07 * HighU ^ 0.75
+                If CheckBox1.Checked Then
+                    n = 0.07 * 1.25 * HighU ^ 0.75
+                Else
+                    n = 0.07 * HighU ^ 0.75
+                End If
             Case 0.05
                 If CheckBox1.Checked Then
                     n = 0.05 * 1.25 * HighU ^ 0.75
@@ -251,8 +259,7 @@ Public Class Form1
         ' Bf keeps the truncated factor so that B still holds the system coefficient when choosing
         ' which period formula to print below.
         Bf = Int(C * 10000) / 10000
-        ' Truncated to three decimals here.
-        m = Int(T * 1000) / 1000
+        m = Int(T * 10000) / 10000
         C = Int(C * I * 10000 * (n ^ (2 / 3)) / 1.25) / 10000
 
         Label1.Text = "C= " & m.ToString
@@ -287,9 +294,17 @@ Public Class Form1
 
             Select Case B
                 Case 0.08
-                    PrintLine(2, "T = 0.08 x H ^ 0.75 = 0.08 x " & Str(HighU) & " ^ 0.75 = " & TimeU.ToString)
+                    If CheckBox1.Checked Then
+                        PrintLine(2, "T = 1.25 x 0.08 x H ^ 0.75 = 1.25 x 0.08 x " & Str(HighU) & " ^ 0.75 = " & TimeU.ToString)
+                    Else
+                        PrintLine(2, "T = 0.08 x H ^ 0.75 = 0.08 x " & Str(HighU) & " ^ 0.75 = " & TimeU.ToString)
+                    End If
                 Case 0.07
-                    PrintLine(2, "T = 0.07 x H ^ 0.75 = 0.07 x " & Str(HighU) & " ^ 0.75 = " & TimeU.ToString)
+                    If CheckBox1.Checked Then
+                        PrintLine(2, "T = 1.25 x 0.07 x H ^ 0.75 = 1.25 x 0.07 x " & Str(HighU) & " ^ 0.75 = " & TimeU.ToString)
+                    Else
+                        PrintLine(2, "T = 0.07 x H ^ 0.75 = 0.07 x " & Str(HighU) & " ^ 0.75 = " & TimeU.ToString)
+                    End If
                 Case 0.05
                     If CheckBox1.Checked Then
                         PrintLine(2, "T = 1.25 x 0.05 x H ^ 0.75 = 1.25 x 0.05 x " & Str(HighU) & " ^ 0.75 = " & TimeU.ToString)
@@ -401,9 +416,17 @@ Public Class Form1
 
         Select Case B
             Case 0.08
-                n = 0.08 * HighU ^ 0.75
+                If CheckBox1.Checked Then
+                    n = 0.08 * 1.25 * HighU ^ 0.75
+                Else
+                    n = 0.08 * HighU ^ 0.75
+                End If
             Case 0.07
-                n = 0.07 * HighU ^ 0.75
+                If CheckBox1.Checked Then
+                    n = 0.07 * 1.25 * HighU ^ 0.75
+                Else
+                    n = 0.07 * HighU ^ 0.75
+                End If
             Case 0.05
                 If CheckBox1.Checked Then
                     n = 0.05 * 1.25 * HighU ^ 0.75
@@ -423,7 +446,7 @@ Public Class Form1
         T = A * C * I / G
         TimeU = Int(n * 10000) / 10000
         B = Int(C * 10000) / 10000
-        m = Int(T * 1000) / 1000
+        m = Int(T * 10000) / 10000
         C = Int(C * I * 10000 * (n ^ (2 / 3)) / 1.25) / 10000
 
         Label1.Text = "C= " & m.ToString
@@ -521,7 +544,7 @@ Public Class Form1
                         ' Setting Text re-enters this handler. The restored value parses, so the
                         ' nesting stops after one call, which also increments EditCount.
                         High.Text = N2
-                        High.Select(EditCount + 2, 0)
+                        High.Select(High.Text.Length, 0)
                     End If
             End Select
 

@@ -91,17 +91,26 @@ Public Class Form1Tests
         For Each line In {"A= 0.35", "I= 1", "R= 7", "H= 16 m", "Type of Ground =  1  =>", "T0 = 0.1", "Ts = 0.4", "S = 1.5",
                           "T = 0.08 x H ^ 0.75 = 0.08 x  16 ^ 0.75 = 0.64",
                           "Ts < T   => B = (S + 1) x ( Ts / T ) ^ ( 2/3 ) = ( 1.5 + 1 ) x ( 0.4 / 0.64 ) ^ ( 2/3 ) = 1.8275",
-                          "C = A B I / R = 0.35 x 1.8275 x 1 /  7 = 0.091",
+                          "C = A B I / R = 0.35 x 1.8275 x 1 /  7 = 0.0913",
                           "I* = BI T ^ (2/3) / 1.25 = 1.8275 x 1 x 0.64 ^ (2/3) / 1.25 = 1.0857"}
             Assert.Contains(line, sheet)
         Next
+        f.CheckBox1.Checked = True
+        f.BtnCalc.PerformClick()
+        Dim shown = Results(f)
+        sheet = SavedLines(f, f.CalculationSheetToolStripMenuItem)
+        Assert.Contains("T = 1.25 x 0.08 x H ^ 0.75 = 1.25 x 0.08 x  16 ^ 0.75 = 0.8", sheet)
+        Assert.Contains("C = A B I / R = 0.35 x 1.5749 x 1 /  7 = 0.0787", sheet)
+        Assert.Equal(shown, Results(f))
         f.Close()
     End Sub
 
     <Fact>
     Public Sub SpectrumSavesTheFactorForEachPeriod()
         Dim f = Entered(1, 1, "0.3", "1", "7", "10")
+        f.CheckBox1.Checked = True
         f.BtnCalc.PerformClick()
+        Dim shown = Results(f)
         Dim rows = SavedLines(f, f.SpectrumToolStripMenuItem).Select(Function(l) l.Split({" "c, vbTab(0)}, StringSplitOptions.RemoveEmptyEntries).Select(AddressOf Val).ToArray).ToArray
         Assert.Equal(101, rows.Length)
         Assert.Equal({0, 1}, rows(0))
@@ -110,6 +119,7 @@ Public Class Form1Tests
         Assert.Equal({0.5, 2.5}, rows(10))
         Assert.Equal({1, 1.5749}, rows(20))
         Assert.Equal({5, 0.5386}, rows(100))
+        Assert.Equal(shown, Results(f))
         f.Close()
     End Sub
 
