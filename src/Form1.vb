@@ -6,7 +6,7 @@ Public Class Form1
 
 
     Private Sub BtnCalc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCalc.Click
-        Dim G As Double
+        Dim R As Double
         Dim A As Double
         Dim B As Double
         Dim C As Double
@@ -16,11 +16,11 @@ Public Class Form1
         Dim Tzero As Double
         Dim Ts As Double
         Dim S As Double
-        Dim T As Double
+        Dim Coefficient As Double
         Dim Tu As Integer
         Dim key1 As String
         Dim key2 As String
-        Dim n As Double
+        Dim T As Double
         Dim m As Double
 
         ' Val stops at the first character it cannot parse and returns 0 for empty text, so an
@@ -28,7 +28,7 @@ Public Class Form1
         HighU = Val(High.Text.ToString)
         A = Val(Acceleration.Text.ToString)
         I = Val(Importance.Text.ToString)
-        G = Val(Behavior.Text.ToString)
+        R = Val(Behavior.Text.ToString)
 
         key1 = Stype.Text.ToString
         key2 = Gtype.Text.ToString
@@ -72,56 +72,56 @@ Public Class Form1
         End Select
 
         ' B is compared with the same literals assigned above. If Stype matched no case, B stays
-        ' 0, no branch runs and n stays 0.
+        ' 0, no branch runs and T stays 0.
         Select Case B
             Case 0.08
                 ' When checked, the period grows by 1.25 for every system. 0.1 equals 0.08 × 1.25.
                 If CheckBox1.Checked Then
-                    n = 0.1 * HighU ^ 0.75
+                    T = 0.1 * HighU ^ 0.75
                 Else
-                    n = 0.08 * HighU ^ 0.75
+                    T = 0.08 * HighU ^ 0.75
                 End If
             Case 0.07
                 If CheckBox1.Checked Then
-                    n = 0.07 * 1.25 * HighU ^ 0.75
+                    T = 0.07 * 1.25 * HighU ^ 0.75
                 Else
-                    n = 0.07 * HighU ^ 0.75
+                    T = 0.07 * HighU ^ 0.75
                 End If
             Case 0.05
                 If CheckBox1.Checked Then
-                    n = 0.05 * 1.25 * HighU ^ 0.75
+                    T = 0.05 * 1.25 * HighU ^ 0.75
                 Else
-                    n = 0.05 * HighU ^ 0.75
+                    T = 0.05 * HighU ^ 0.75
                 End If
         End Select
         ' The ranges overlap at Tzero and Ts, and the first matching Case wins. Both formulas give
         ' S + 1 at those points, so the curve stays continuous. For example, H = 16 m on the 0.08
-        ' system gives n = 0.08 × 16^0.75 = 0.64. With Ts = 0.4 and S = 1.5 that gives 2.5 ×
+        ' system gives T = 0.08 × 16^0.75 = 0.64. With Ts = 0.4 and S = 1.5 that gives 2.5 ×
         ' (0.4/0.64)^(2/3) ≈ 1.8275.
-        Select Case n
+        Select Case T
             Case 0 To Tzero
-                C = 1 + S * (n / Tzero)
+                C = 1 + S * (T / Tzero)
             Case Tzero To Ts
                 C = S + 1
             Case Is > Ts
-                C = (S + 1) * ((Ts / n) ^ (2 / 3))
+                C = (S + 1) * ((Ts / T) ^ (2 / 3))
         End Select
 
-        ' C still holds the spectral factor here, so T becomes the base-shear coefficient A·B·I/R.
+        ' C still holds the spectral factor here, so Coefficient is A·B·I/R.
         ' For example, A = 0.35, C = 1.8275, I = 1 and R = 7 give about 0.0914.
-        T = (A * C * I) / G
+        Coefficient = (A * C * I) / R
         ' Int truncates toward zero instead of rounding, so 0.75669 becomes 0.7566.
-        TimeU = Int(n * 10000) / 10000
+        TimeU = Int(T * 10000) / 10000
         ' From here B holds the truncated spectral factor, no longer the system coefficient.
         B = Int(C * 10000) / 10000
-        m = Int(T * 10000) / 10000
-        C = Int(C * I * 10000 * (n ^ (2 / 3)) / 1.25) / 10000
+        m = Int(Coefficient * 10000) / 10000
+        C = Int(C * I * 10000 * (T ^ (2 / 3)) / 1.25) / 10000
 
         Label1.Text = "C= " & m.ToString
         Label2.Text = "I= " & C.ToString
         Label3.Text = "T= " & TimeU.ToString
         ZoneFactor.Text = "Z= " & A.ToString
-        Rw.Text = "Rw= " & G.ToString
+        Rw.Text = "Rw= " & R.ToString
         ' The older-code equivalents are derived with S fixed at 1, so this label always shows 1.
         Seismic.Text = "S= " & "1"
         ' The save menus are enabled only here. Every input handler disables them again, so a
@@ -161,7 +161,7 @@ Public Class Form1
     ''' </summary>
     Private Sub CalculationSheetToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CalculationSheetToolStripMenuItem.Click
 
-        Dim G As Double
+        Dim R As Double
         Dim A As Double
         Dim B As Double
         Dim Bf As Double
@@ -172,17 +172,17 @@ Public Class Form1
         Dim Tzero As Double
         Dim Ts As Double
         Dim S As Double
-        Dim T As Double
+        Dim Coefficient As Double
         Dim Tu As Integer
         Dim key1 As String
         Dim key2 As String
-        Dim n As Double
+        Dim T As Double
         Dim m As Double
 
         HighU = Val(High.Text.ToString)
         A = Val(Acceleration.Text.ToString)
         I = Val(Importance.Text.ToString)
-        G = Val(Behavior.Text.ToString)
+        R = Val(Behavior.Text.ToString)
 
         key1 = Stype.Text.ToString
         key2 = Gtype.Text.ToString
@@ -228,39 +228,39 @@ Public Class Form1
         Select Case B
             Case 0.08
                 If CheckBox1.Checked Then
-                    n = 0.08 * 1.25 * HighU ^ 0.75
+                    T = 0.08 * 1.25 * HighU ^ 0.75
                 Else
-                    n = 0.08 * HighU ^ 0.75
+                    T = 0.08 * HighU ^ 0.75
                 End If
             Case 0.07
                 If CheckBox1.Checked Then
-                    n = 0.07 * 1.25 * HighU ^ 0.75
+                    T = 0.07 * 1.25 * HighU ^ 0.75
                 Else
-                    n = 0.07 * HighU ^ 0.75
+                    T = 0.07 * HighU ^ 0.75
                 End If
             Case 0.05
                 If CheckBox1.Checked Then
-                    n = 0.05 * 1.25 * HighU ^ 0.75
+                    T = 0.05 * 1.25 * HighU ^ 0.75
                 Else
-                    n = 0.05 * HighU ^ 0.75
+                    T = 0.05 * HighU ^ 0.75
                 End If
         End Select
-        Select Case n
+        Select Case T
             Case 0 To Tzero
-                C = 1 + S * (n / Tzero)
+                C = 1 + S * (T / Tzero)
             Case Tzero To Ts
                 C = S + 1
             Case Is > Ts
-                C = (S + 1) * ((Ts / n) ^ (2 / 3))
+                C = (S + 1) * ((Ts / T) ^ (2 / 3))
         End Select
 
-        T = A * C * I / G
-        TimeU = Int(n * 10000) / 10000
+        Coefficient = A * C * I / R
+        TimeU = Int(T * 10000) / 10000
         ' Bf keeps the truncated factor so that B still holds the system coefficient when choosing
         ' which period formula to print below.
         Bf = Int(C * 10000) / 10000
-        m = Int(T * 10000) / 10000
-        C = Int(C * I * 10000 * (n ^ (2 / 3)) / 1.25) / 10000
+        m = Int(Coefficient * 10000) / 10000
+        C = Int(C * I * 10000 * (T ^ (2 / 3)) / 1.25) / 10000
 
         Label1.Text = "C= " & m.ToString
         Label2.Text = "I= " & C.ToString
@@ -281,7 +281,7 @@ Public Class Form1
 
             PrintLine(2, "A= " & A.ToString)
             PrintLine(2, "I= " & I.ToString)
-            PrintLine(2, "R= " & G.ToString)
+            PrintLine(2, "R= " & R.ToString)
             PrintLine(2, "H= " & HighU.ToString & " m")
             PrintLine(2, " ")
 
@@ -313,7 +313,7 @@ Public Class Form1
                     End If
             End Select
             PrintLine(2, " ")
-            Select Case n
+            Select Case T
                 Case 0 To Tzero
                     PrintLine(2, "0 < T < T0   => B = 1 + S x ( T / T0 ) = 1 + " & S.ToString & " x ( " & TimeU.ToString & " / " & Tzero.ToString & " = " & Bf.ToString)
                 Case Tzero To Ts
@@ -323,7 +323,7 @@ Public Class Form1
             End Select
             PrintLine(2, " ")
 
-            PrintLine(2, "C = A B I / R = " & A.ToString & " x " & Bf.ToString & " x " & I.ToString & " / " & Str(G) & " = " & m.ToString)
+            PrintLine(2, "C = A B I / R = " & A.ToString & " x " & Bf.ToString & " x " & I.ToString & " / " & Str(R) & " = " & m.ToString)
             PrintLine(2, " ")
             PrintLine(2, " ")
             PrintLine(2, "Calculation of UBC 94 code parameters")
@@ -333,7 +333,7 @@ Public Class Form1
             PrintLine(2, "ZI*C* / Rw = ABI / R")
 
             PrintLine(2, " ")
-            PrintLine(2, "Rw = R = " & G.ToString)
+            PrintLine(2, "Rw = R = " & R.ToString)
             PrintLine(2, " ")
             PrintLine(2, "Z = A = " & A.ToString & "         =>     I*= BI/C*")
             PrintLine(2, " ")
@@ -351,7 +351,7 @@ Public Class Form1
     ''' Recomputes the inputs and writes the design spectrum as rows of period and spectral factor.
     ''' </summary>
     Private Sub SpectrumToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SpectrumToolStripMenuItem.Click
-        Dim G As Double
+        Dim R As Double
         Dim A As Double
         Dim B As Double
         Dim C As Double
@@ -361,18 +361,18 @@ Public Class Form1
         Dim Tzero As Double
         Dim Ts As Double
         Dim S As Double
-        Dim T As Double
+        Dim Coefficient As Double
         Dim Tu As Integer
         Dim key1 As String
         Dim key2 As String
-        Dim i18 As Integer
-        Dim n As Double
+        Dim Hundredths As Integer
+        Dim T As Double
         Dim m As Double
 
         HighU = Val(High.Text.ToString)
         A = Val(Acceleration.Text.ToString)
         I = Val(Importance.Text.ToString)
-        G = Val(Behavior.Text.ToString)
+        R = Val(Behavior.Text.ToString)
 
         key1 = Stype.Text.ToString
         key2 = Gtype.Text.ToString
@@ -417,37 +417,37 @@ Public Class Form1
         Select Case B
             Case 0.08
                 If CheckBox1.Checked Then
-                    n = 0.08 * 1.25 * HighU ^ 0.75
+                    T = 0.08 * 1.25 * HighU ^ 0.75
                 Else
-                    n = 0.08 * HighU ^ 0.75
+                    T = 0.08 * HighU ^ 0.75
                 End If
             Case 0.07
                 If CheckBox1.Checked Then
-                    n = 0.07 * 1.25 * HighU ^ 0.75
+                    T = 0.07 * 1.25 * HighU ^ 0.75
                 Else
-                    n = 0.07 * HighU ^ 0.75
+                    T = 0.07 * HighU ^ 0.75
                 End If
             Case 0.05
                 If CheckBox1.Checked Then
-                    n = 0.05 * 1.25 * HighU ^ 0.75
+                    T = 0.05 * 1.25 * HighU ^ 0.75
                 Else
-                    n = 0.05 * HighU ^ 0.75
+                    T = 0.05 * HighU ^ 0.75
                 End If
         End Select
-        Select Case n
+        Select Case T
             Case 0 To Tzero
-                C = 1 + S * (n / Tzero)
+                C = 1 + S * (T / Tzero)
             Case Tzero To Ts
                 C = S + 1
             Case Is > Ts
-                C = (S + 1) * ((Ts / n) ^ (2 / 3))
+                C = (S + 1) * ((Ts / T) ^ (2 / 3))
         End Select
 
-        T = A * C * I / G
-        TimeU = Int(n * 10000) / 10000
+        Coefficient = A * C * I / R
+        TimeU = Int(T * 10000) / 10000
         B = Int(C * 10000) / 10000
-        m = Int(T * 10000) / 10000
-        C = Int(C * I * 10000 * (n ^ (2 / 3)) / 1.25) / 10000
+        m = Int(Coefficient * 10000) / 10000
+        C = Int(C * I * 10000 * (T ^ (2 / 3)) / 1.25) / 10000
 
         Label1.Text = "C= " & m.ToString
         Label2.Text = "I= " & C.ToString
@@ -462,21 +462,21 @@ Public Class Form1
         If SaveFileDialog1.FileName <> "" And SaveFileDialog1.FileName <> "Spectrum" Then
             FileOpen(1, SaveFileDialog1.FileName, OpenMode.Output)
 
-            ' i18 counts the period in hundredths of a second, giving 101 rows from 0.00 to 5.00 s
+            ' Hundredths counts the period in hundredths of a second, giving 101 rows from 0.00 to 5.00 s
             ' in 0.05 s steps. The bounds below are scaled by 100 to match.
-            For i18 = 0 To 500 Step 5
-                Select Case i18
+            For Hundredths = 0 To 500 Step 5
+                Select Case Hundredths
                     Case 0 To Tzero * 100
-                        B = 1 + S * (i18 / 100 / Tzero)
+                        B = 1 + S * (Hundredths / 100 / Tzero)
                     Case Tzero * 100 To Ts * 100
                         B = S + 1
                     Case Is > Ts * 100
-                        ' i18 is above Ts·100 in this branch, so the division never sees 0.
-                        B = (S + 1) * ((100 * Ts / i18) ^ (2 / 3))
+                        ' Hundredths is above Ts·100 in this branch, so the division never sees 0.
+                        B = (S + 1) * ((100 * Ts / Hundredths) ^ (2 / 3))
                 End Select
                 ' Each row holds the period in seconds and the spectral factor truncated to four
                 ' decimals.
-                PrintLine(1, i18 / 100, TAB(), Int(B * 10000) / 10000)
+                PrintLine(1, Hundredths / 100, TAB(), Int(B * 10000) / 10000)
             Next
 
             FileClose(1)
@@ -516,16 +516,16 @@ Public Class Form1
     End Sub
 
     Dim EditCount As Integer = 0
-    Dim N2 As Double
+    Dim LastHeight As Double
 
     ''' <summary>
-    ''' Keeps High numeric. A failed parse restores the last value that parsed, kept in N2, or
+    ''' Keeps High numeric. A failed parse restores the last value that parsed, kept in LastHeight, or
     ''' clears the box when that value is 0.
     ''' </summary>
     Private Sub High_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles High.TextChanged
 
         Try
-            N2 = CType(High.Text, Double)
+            LastHeight = CType(High.Text, Double)
             EditCount = EditCount + 1
 
         Catch ex As Exception
@@ -538,12 +538,12 @@ Public Class Form1
                 Case "."
                 Case ""
                 Case Else
-                    If N2 = 0 Then
+                    If LastHeight = 0 Then
                         High.Text = ""
                     Else
                         ' Setting Text re-enters this handler. The restored value parses, so the
                         ' nesting stops after one call, which also increments EditCount.
-                        High.Text = N2
+                        High.Text = LastHeight
                         High.Select(High.Text.Length, 0)
                     End If
             End Select
